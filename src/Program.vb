@@ -13,6 +13,7 @@ Module Program
 		
 		If mutex_juzUruchomiony Then
 			Windows.Forms.Application.Run(New Form1)
+			GC.KeepAlive(mutex)
 		Else
 			MsgBox("Inna instancja tej aplikacji jest już uruchomiona")
 		End If
