@@ -7,11 +7,11 @@ Module Program
 	Public Sub Main()
 		MsgBox("Program.Main")
 		
-		Dim mutex_juzUruchomiony As Boolean
+		Dim utworzonoNowy As Boolean
 		' The flag becomes True only when this call creates the named mutex and takes ownership.
-		Dim mutex As New Threading.Mutex(True, "UnikalnaNazwaMutexu", mutex_juzUruchomiony)
+		Dim mutex As New Threading.Mutex(True, "UnikalnaNazwaMutexu", utworzonoNowy)
 		
-		If mutex_juzUruchomiony Then
+		If utworzonoNowy Then
 			Windows.Forms.Application.Run(New Form1)
 			GC.KeepAlive(mutex)
 		Else
